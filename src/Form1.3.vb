@@ -4,29 +4,6 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    <Runtime.InteropServices.DllImport("vzdapi.dll", EntryPoint:="DapiGetText", ExactSpelling:=True, _
-        CharSet:=Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
-    Private Shared Function DapiGetText(<Runtime.InteropServices.MarshalAs( _
-            Runtime.InteropServices.UnmanagedType.VBByRefStr)> ByRef Buffer As String, _
-           ByVal length As Integer, ByVal Timeout As Integer) As String
-    End Function
-
-    <Runtime.InteropServices.DllImport("vzdapi.dll", EntryPoint:="DapiSpeak", ExactSpelling:=True, _
-        CharSet:=Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
-Private Shared Function DapiSpeak(<Runtime.InteropServices.MarshalAs( _
-        Runtime.InteropServices.UnmanagedType.VBByRefStr)> ByRef txt As String, _
-       ByVal Timeout As Integer) As Boolean
-    End Function
-
-    <Runtime.InteropServices.DllImport("vzdapi.dll", EntryPoint:="DapiESP", ExactSpelling:=True, _
-        CharSet:=Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
-Private Shared Function DapiESP(<Runtime.InteropServices.MarshalAs( _
-        Runtime.InteropServices.UnmanagedType.VBByRefStr)> ByRef Avatar As String, _
-       <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.VBByRefStr)> ByRef txt As String, _
-       ByVal Timeout As Integer) As Boolean
-    End Function
-
-
     ''' <summary>
     ''' Delays are reloaded from settings on each click, so a changed setting applies without a
     ''' restart.

@@ -9,11 +9,6 @@ Partial Public Class Form1
 
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Every call here passes 5000 as Timeout and ignores the Boolean result.
-    ''' </summary>
-    Private Declare Function DapiSpeak Lib "vzdapi.dll" Alias "DapiSpeak" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
-
     Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles ListView1.ColumnClick
         ' Header clicks are ignored while btnAskForRegisters is disabled, and the header text
         ' keeps its current prefix.

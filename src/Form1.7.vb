@@ -8,12 +8,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Declared Ansi, so the text is passed to the native call as single-byte characters. Every
-    ''' call here passes a timeout of 5000.
-    ''' </summary>
-    Private Declare Ansi Function DapiSpeak Lib "vzdapi.dll" (ByRef txt As String, ByVal Timeout As Integer) As Boolean
-
-    ''' <summary>
     ''' Settings are reloaded on every click, so delay and player-count changes take effect without
     ''' a restart.
     ''' </summary>
