@@ -115,7 +115,7 @@ Partial Public Class Form1
     ''' Windows; window handles pass between them unchanged. Returns IntPtr.Zero when no window
     ''' matches, and Nothing for either argument matches any value.
     ''' </summary>
-    Private Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+    Private Declare Function FindWindow Lib "user32" Alias "FindWindowA" (<MarshalAs(UnmanagedType.LPStr)> ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
     Public Declare Auto Function GetWindow Lib "user32" (ByVal hwnd As IntPtr, ByVal wCmd As UInteger) As IntPtr
     ''' <summary>
     ''' Overloads are picked by argument types; this one and the next differ only in wParam, so an
