@@ -104,3 +104,64 @@ Public Class GameFlowTests
     End Sub
 
 End Class
+
+Public Class CountdownTests
+
+    <Fact>
+    Public Sub AutoCountdownChecksSendsCountsDownAndClosesTheRound()
+        Dim main = StartProgram(settings:=Sub() MySettings.Default.AutoCountEnabled = "Yes")
+        Click(main.btnStartGame)
+        Say("ESP from Alice: Register me please!", "ESP from Bob: Register me please!")
+        Click(main.btnGetRegisters)
+        NewRound(main)
+        Assert.True(main.Timer1.Enabled)
+        Say(Reply("Alice", 1, {2, 5, 0, 0, 0}))
+        main.lblTime.Text = "16"
+        Pump(1.5)
+        Assert.Equal("5", Column(main, 0, 2))
+        Assert.Contains("Host: Bob", Chat())
+        main.lblTime.Text = "6"
+        Pump(7.5)
+        Assert.EndsWith("Host: * Auto Countdown 5... *" & vbLf & "Host: * 4 *" & vbLf & "Host: * 3 *" & vbLf & "Host: * 2 *" & vbLf &
+                        "Host: * 1 *" & vbLf & "Host: * Times Up! *" & vbLf & "Host: Round is Finished and Adding Scores" & vbLf, Chat())
+        Assert.False(main.Timer1.Enabled)
+        Assert.True(main.btnNextRound.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PauseAndResumeAreRefusedInTheLastFiveSeconds()
+        Dim main = StartProgram(settings:=Sub() MySettings.Default.AutoCountEnabled = "Yes")
+        main.lblTime.Text = "20"
+        main.Timer1.Start()
+        Click(main.PauseAndResumeToolStripMenuItem)
+        Assert.False(main.Timer1.Enabled)
+        Click(main.PauseAndResumeToolStripMenuItem)
+        Assert.True(main.Timer1.Enabled)
+        main.lblTime.Text = "5"
+        Click(main.PauseAndResumeToolStripMenuItem)
+        Assert.True(main.Timer1.Enabled)
+        Assert.EndsWith("Host: * Auto Countdown is Paused at 20 Seconds *" & vbLf & "Host: * Auto Countdown is Resumed at 20 Seconds *" & vbLf &
+                        "Host: * Pause Not Allowed During Last 5 Seconds *" & vbLf, Chat())
+    End Sub
+
+    <Fact>
+    Public Sub PauseAndResumeIsOffWithoutAutoCountdown()
+        Dim main = StartProgram()
+        Assert.False(main.PauseAndResumeToolStripMenuItem.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub EspToSendInResultsAndOverrideCheckSendsCloseTheRound()
+        Dim main = StartGame("Alice", "Bob")
+        PlayRound(main, "Alice", {1, 1, 0, 0, 0})
+        Click(main.ESPToSendInResultsToolStripMenuItem)
+        Assert.EndsWith("ESP to Bob: Please Send in Your Results Now!" & vbLf, Chat())
+        Assert.DoesNotContain("ESP to Alice: Please Send", Chat())
+        Click(main.OverrideCheckSendsToolStripMenuItem1)
+        Assert.Equal("True", Column(main, 1, 8))
+        Assert.Contains("Host: Host Overrides Check Sends" & vbLf & "Host: ** Check OK **", Chat())
+        Assert.True(main.btnNextRound.Enabled)
+        Assert.False(main.btnCheckSends.Enabled)
+    End Sub
+
+End Class
