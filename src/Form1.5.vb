@@ -339,7 +339,7 @@ Partial Public Class Form1
             Dim myList As New List(Of String)
             Dim playersIndex As Integer
             For playersIndex = 0 To selectedPlayers.Count - 1
-                Dim p As ListViewItem = lvRef.FindItemWithText(selectedPlayers(playersIndex).ToString)
+                Dim p As ListViewItem = lvRef.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = selectedPlayers(playersIndex).ToString)
                 lvRef.Items.RemoveAt(p.Index)
                 If prevValue <> CType(selectedPlayers(playersIndex), Integer) Then
                     prevValue = CType(selectedPlayers(playersIndex), Integer)

@@ -152,7 +152,7 @@ Partial Public Class Form1
 
                         ' Each match is removed from the copy, so the next player with the same
                         ' score is found on a later pass instead of the same row again.
-                        Dim player As ListViewItem = TempListView.FindItemWithText(Scores.Item(i).ToString)
+                        Dim player As ListViewItem = TempListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = Scores.Item(i).ToString)
                         TempListView.Items.RemoveAt(player.Index)
 
                         ' Places are dense: equal scores share a place and the next score takes
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     ' Create a list for the players from the TEMP listview with the top four scores 
                     For i = 0 To Scores.Count - 1
 
-                        Dim player As ListViewItem = TempListView.FindItemWithText(Scores.Item(i).ToString)
+                        Dim player As ListViewItem = TempListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = Scores.Item(i).ToString)
                         TempListView.Items.RemoveAt(player.Index)
 
                         ' Equal scores share a place, as in the top 3 branch, so more than four
@@ -365,7 +365,7 @@ Partial Public Class Form1
                     ' Create a list for the players from the TEMP listview with the top five scores 
                     For i = 0 To Scores.Count - 1
 
-                        Dim player As ListViewItem = TempListView.FindItemWithText(Scores.Item(i).ToString)
+                        Dim player As ListViewItem = TempListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = Scores.Item(i).ToString)
                         TempListView.Items.RemoveAt(player.Index)
 
                         If lastPrintedScore <> CInt(Scores.Item(i)) Then
@@ -467,7 +467,7 @@ Partial Public Class Form1
                     For i = 0 To Scores.Count - 1
 
 
-                        Dim player As ListViewItem = TempListView.FindItemWithText(Scores.Item(i).ToString)
+                        Dim player As ListViewItem = TempListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = Scores.Item(i).ToString)
                         TempListView.Items.RemoveAt(player.Index)
 
                         If lastPrintedScore <> CInt(Scores.Item(i)) Then
@@ -562,7 +562,7 @@ Partial Public Class Form1
                     ' Create a list for the players from the TEMP listview with the top score 
                     For i = 0 To Scores.Count - 1
 
-                        Dim player As ListViewItem = TempListView.FindItemWithText(Scores.Item(i).ToString)
+                        Dim player As ListViewItem = TempListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = Scores.Item(i).ToString)
                         TempListView.Items.RemoveAt(player.Index)
 
                         If lastPrintedScore <> CInt(Scores.Item(i)) Then

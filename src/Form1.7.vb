@@ -66,7 +66,7 @@ Partial Public Class Form1
                         ' Finds a remaining row that matches this score's text. Removing it next
                         ' means a second player with the same score is found on the next pass
                         ' instead of the same row again.
-                        Dim newItem As ListViewItem = CpyListView.FindItemWithText(score(i).ToString)
+                        Dim newItem As ListViewItem = CpyListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = score(i).ToString)
                         CpyListView.Items.RemoveAt(newItem.Index)
                         ' Players with equal scores share one rank. Example with Top 2 and scores
                         ' 50, 40, 40, 30: 50 is rank 1, both 40s are rank 2, and 30 is rank 3 and
@@ -141,7 +141,7 @@ Partial Public Class Form1
                     Dim n As Integer = 0
                     Dim lista As New List(Of String)
                     For i = 0 To score.Count - 1
-                        Dim newItem As ListViewItem = CpyListView.FindItemWithText(score(i).ToString)
+                        Dim newItem As ListViewItem = CpyListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = score(i).ToString)
                         CpyListView.Items.RemoveAt(newItem.Index)
                         If prevscore <> CInt(score(i)) Then
                             prevscore = CInt(score(i))
@@ -209,7 +209,7 @@ Partial Public Class Form1
                     Dim n As Integer = 0
                     Dim lista As New List(Of String)
                     For i = 0 To score.Count - 1
-                        Dim newItem As ListViewItem = CpyListView.FindItemWithText(score(i).ToString)
+                        Dim newItem As ListViewItem = CpyListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = score(i).ToString)
                         CpyListView.Items.RemoveAt(newItem.Index)
                         If prevscore <> CInt(score(i)) Then
                             prevscore = CInt(score(i))
@@ -280,7 +280,7 @@ Partial Public Class Form1
                     Dim n As Integer = 0
                     Dim lista As New List(Of String)
                     For i = 0 To score.Count - 1
-                        Dim newItem As ListViewItem = CpyListView.FindItemWithText(score(i).ToString)
+                        Dim newItem As ListViewItem = CpyListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = score(i).ToString)
                         CpyListView.Items.RemoveAt(newItem.Index)
                         If prevscore <> CInt(score(i)) Then
                             prevscore = CInt(score(i))
@@ -343,7 +343,7 @@ Partial Public Class Form1
                     Dim n As Integer = 0
                     Dim lista As New List(Of String)
                     For i = 0 To score.Count - 1
-                        Dim newItem As ListViewItem = CpyListView.FindItemWithText(score(i).ToString)
+                        Dim newItem As ListViewItem = CpyListView.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(2).Text = score(i).ToString)
                         CpyListView.Items.RemoveAt(newItem.Index)
                         If prevscore <> CInt(score(i)) Then
                             prevscore = CInt(score(i))
