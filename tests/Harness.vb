@@ -132,4 +132,23 @@ Public Module Harness
     Public Function Column(ByVal main As Form1, ByVal row As Integer, ByVal col As Integer) As String
         Return main.ListView1.Items(row).SubItems(col).Text
     End Function
+
+    ''' <summary>Where the transcript ends now.</summary>
+    Public Function Mark() As Integer
+        Return Chat().Length
+    End Function
+
+    ''' <summary>The lines written since the mark are these, spoken by the host unless they are ESPs.</summary>
+    Public Sub AssertSpoken(ByVal since As Integer, ParamArray lines As String())
+        Assert.Equal(lines.Select(Function(l) If(l.StartsWith("ESP to "), l, "Host: " & l)),
+                     Chat().Substring(since).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries))
+    End Sub
+
+    ''' <summary>Alice, Bob and Carol after a closed round 1: bumps 9, 1, 2; points 2, 9, 9; Alice a
+    ''' rainbow and two bullies, Bob a black.</summary>
+    Public Function ScoredGame() As Form1
+        Dim main = StartGame("Alice", "Bob", "Carol")
+        PlayRound(main, "Alice", {9, 2, 1, 0, 2}, "Bob", {1, 9, 0, 1, 0}, "Carol", {2, 9, 0, 0, 0})
+        Return main
+    End Function
 End Module
