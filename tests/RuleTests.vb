@@ -1,0 +1,95 @@
+Imports Bump_Hoster.My
+
+Public Class SpinEncodingTests
+
+    <Fact>
+    Public Sub EncodingRoundTripsSpinsAndSavedLinesOnOneLineWithoutPipes()
+        For Each plain In {"35485|3|12|40||-1|-1|2|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|-1|q",
+                           "Zoë|0|0|0|45103|0|0|0|False|0|0|0|0||-1|-1||Spin|abc|"}
+            Dim coded = Form1.EncryptSpin(plain)
+            Assert.DoesNotMatch("[|\r\n]", coded)
+            Assert.DoesNotContain("Spin", coded)
+            Assert.Equal(plain, Form1.DecryptSpin(coded))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TextThatIsNotAnEncodingDecodesToNothing()
+        Assert.Equal("", Form1.DecryptSpin("Register me please!"))
+        Assert.Equal("", Form1.DecryptSpin("/w=="))
+    End Sub
+
+End Class
+
+Public Class CheckSendsRuleTests
+
+    Private Shared Function SpinSend(ByVal name As String, ByVal body As String) As String
+        Return "ESP from " & name & ": SpinSend|" & Form1.EncryptSpin(body)
+    End Function
+
+    <Fact>
+    Public Sub RepliesOfAnotherRoundOrSetOrTooShortOrAlreadyScoredChangeNothing()
+        Dim main = StartGame("Ann", "Bob", "Cid", "Dee")
+        NewRound(main)
+        Dim setChar = MySettings.Default.LastCharacter
+        Dim otherSet = If(setChar = "A", "B", "A")
+        Say(Reply("Ann", 2, {4, 4, 0, 0, 0}),
+            SpinSend("Bob", "4|4|0|0|0|" & String.Join("|", Enumerable.Repeat("1", 25)) & "|1|" & otherSet),
+            SpinSend("Cid", "4|4|0|0|0|1|" & setChar),
+            Reply("Dee", 1, {4, 5, 1, 0, 2}, history:="3"))
+        Click(main.btnCheckSends)
+        For row = 0 To 2
+            Assert.Equal({"0", "0", "False"}, {Column(main, row, 1), Column(main, row, 2), Column(main, row, 8)})
+        Next
+        Assert.Equal({"4", "5", "1", "2", "True"}, {Column(main, 3, 1), Column(main, 3, 2), Column(main, 3, 5), Column(main, 3, 7), Column(main, 3, 8)})
+        Say(Reply("Dee", 1, {7, 7, 0, 0, 0}))
+        Click(main.btnCheckSends)
+        Assert.Equal({"4", "5"}, {Column(main, 3, 1), Column(main, 3, 2)})
+        main.ListView1.Items(3).Selected = True
+        Application.DoEvents()
+        Assert.Same(Form1.blueMarble, main.pic00.Image)
+        Assert.Same(Form1.blueMarble, main.pic44.Image)
+    End Sub
+
+End Class
+
+Public Class RegisterRuleTests
+
+    <Fact>
+    Public Sub GetRegistersStopsAtTheLatestMarkerAndIgnoresEspTo()
+        Dim main = StartProgram()
+        Say("ESP from Early: Register me please!")
+        Click(main.btnStartGame)
+        Say("ESP to Zed: Register me please!", "ESP from Ann: Register me please!")
+        Click(main.btnGetRegisters)
+        Assert.Equal({"Ann"}, main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Say("ESP from Old: Register me please!", "Host: x Zed has been deleted from the game x", "ESP from Bob: Register me please!")
+        Click(main.btnGetRegisters)
+        Assert.Equal({"Ann", "Bob"}, main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+    End Sub
+
+End Class
+
+Public Class ScoreRuleTests
+
+    <Fact>
+    Public Sub TopWinnersKeepDensePlaces()
+        Dim main = StartGame("Ann", "Bob", "Cid", "Dee")
+        MySettings.Default.TopNumPlayers = 2
+        PlayRound(main, "Ann", {0, 5, 0, 0, 0}, "Bob", {0, 9, 0, 0, 0}, "Cid", {0, 7, 0, 0, 0}, "Dee", {0, 9, 0, 0, 0})
+        Dim since = Mark()
+        Click(main.ListTopWinnersToolStripMenuItem)
+        AssertSpoken(since, "The Top 2 Winners are... ", "Bob = 9  tie", "Dee = 9  tie", "Cid = 7", "* End of List *")
+    End Sub
+
+    <Fact>
+    Public Sub AddingMonthlyScoresAgainMergesIntoTheStoredTotals()
+        Dim main = ScoredGame()
+        For i = 1 To 2
+            Answers.Enqueue(DialogResult.Yes)
+            Click(main.AddMonthlyScoresToolStripMenuItem)
+        Next
+        Assert.Equal({"Alice|4|", "Bob|18|", "Carol|18|"}, File.ReadAllLines("Monthly.txt"))
+    End Sub
+
+End Class
