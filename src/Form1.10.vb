@@ -37,14 +37,21 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Encodes a spin, a reply or a saved line as one line of Base64 text, which holds no "|" and
-    ''' no line break. Each UTF-8 byte is mixed with a key that moves on with its position.
+    ''' Mixes each byte with a key that moves on with its position; mixing twice gives the bytes back.
     ''' </summary>
-    Public Shared Function EncryptSpin(ByVal strText As String) As String
-        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(strText)
+    Private Shared Sub MixSpin(ByVal bytes As Byte())
         For i As Integer = 0 To bytes.Length - 1
             bytes(i) = bytes(i) Xor CByte((i * 37 + 91) And &HFF)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Encodes a spin, a reply or a saved line as one line of Base64 text, which holds no "|" and
+    ''' no line break, made from its UTF-8 bytes mixed by MixSpin.
+    ''' </summary>
+    Public Shared Function EncryptSpin(ByVal strText As String) As String
+        Dim bytes As Byte() = System.Text.Encoding.UTF8.GetBytes(strText)
+        MixSpin(bytes)
         Return Convert.ToBase64String(bytes)
     End Function
 
@@ -54,9 +61,7 @@ Partial Public Class Form1
     Public Shared Function DecryptSpin(ByVal strText As String) As String
         Try
             Dim bytes As Byte() = Convert.FromBase64String(strText)
-            For i As Integer = 0 To bytes.Length - 1
-                bytes(i) = bytes(i) Xor CByte((i * 37 + 91) And &HFF)
-            Next
+            MixSpin(bytes)
             Return New System.Text.UTF8Encoding(False, True).GetString(bytes)
         Catch ex As Exception
             Return ""
