@@ -62,9 +62,8 @@ Partial Public Class Form1
                     personsBody = personsBody.Remove(personsBody.Length - &H1)
 
                     playerMessage = personsBody.Split("|")
-                    ' FindItemWithText matches item text by prefix, so the row updated is the
-                    ' first one whose name begins with this name.
-                    Dim mySearchText As ListViewItem = ListView1.FindItemWithText(ListView1.Items.Item(i).SubItems.Item(0).Text)
+                    ' The row updated is the one this player's prefix was built from.
+                    Dim mySearchText As ListViewItem = ListView1.Items.Item(i)
                     ' The sent flag in column 8 makes a second check in the same round skip a
                     ' player who was already scored, so totals are not added twice. It must hold
                     ' text Convert.ToBoolean accepts, such as "True" or "False".

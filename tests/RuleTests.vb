@@ -51,6 +51,15 @@ Public Class CheckSendsRuleTests
         Assert.Same(Form1.blueMarble, main.pic44.Image)
     End Sub
 
+    <Fact>
+    Public Sub AReplyIsScoredOnItsOwnPlayersRowWhenAnotherNameStartsWithIt()
+        Dim main = StartGame("Al", "Alice")
+        Raise(main.ListView1, "OnColumnClick", New ColumnClickEventArgs(0))
+        PlayRound(main, "Alice", {0, 5, 0, 0, 0}, "Al", {0, 3, 0, 0, 0})
+        Assert.Equal({"Alice 5", "Al 3"}, main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(2).Text))
+        Assert.Contains("Host: ** Check OK **", Chat())
+    End Sub
+
 End Class
 
 Public Class RegisterRuleTests
