@@ -231,7 +231,7 @@ Partial Public Class Form1
                         Dim lstresults As New List(Of String)
                         Dim lst1 As ListViewItem
                         For x As Integer = 0 To MonthlyListScores.Count - 1
-                            lst1 = tieCheck.FindItemWithText(MonthlyListScores(x).ToString)
+                            lst1 = tieCheck.Items.Cast(Of ListViewItem).First(Function(row) row.SubItems(1).Text = MonthlyListScores(x).ToString)
                             ' Removing the matched clone lets the next equal score find a
                             ' different entry.
                             tieCheck.Items.RemoveAt(lst1.Index)

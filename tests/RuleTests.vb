@@ -101,4 +101,13 @@ Public Class ScoreRuleTests
         Assert.Equal({"Alice|4|", "Bob|18|", "Carol|18|"}, File.ReadAllLines("Monthly.txt"))
     End Sub
 
+    <Fact>
+    Public Sub MonthlyScoresAreFoundByTheScoreNotByANameThatStartsWithIt()
+        Dim main = StartProgram()
+        File.WriteAllLines("Monthly.txt", {"7Seas|3|", "Bob|7|"})
+        Dim since = Mark()
+        Click(main.ListMonthlyScoresToolStripMenuItem)
+        AssertSpoken(since, "Monthly scores are... ", "Bob = 7", "7Seas = 3", "** End of List **", "Number of Monthly Players is 2")
+    End Sub
+
 End Class
