@@ -81,15 +81,16 @@ Partial Public Class Form1
     ''' </summary>
     Private dicPlayer As New Dictionary(Of String, Integer)
     ''' <summary>
-    ''' A Declare with no charset marshals String arguments as ANSI. The DLL is loaded on the first
-    ''' call, so a missing vzdapi.dll shows up as an exception at that call, not at startup.
+    ''' A Declare with no charset marshals String arguments as ANSI; marked LPStr, they go in only
+    ''' and are not copied back after the call. The DLL is loaded on the first call, so a missing
+    ''' vzdapi.dll shows up as an exception at that call, not at startup.
     ''' </summary>
-    Private Declare Function DapiStart Lib "vzdapi.dll" (ByVal AppName As String) As Boolean
+    Private Declare Function DapiStart Lib "vzdapi.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal AppName As String) As Boolean
     Private Declare Function DapiStop Lib "vzdapi.dll" () As Integer
     Private Declare Function DapiIsVZThere Lib "vzdapi.dll" () As Boolean
-    Private Declare Function DapiGetText Lib "vzdapi.dll" (ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
-    Private Declare Function DapiSpeak Lib "vzdapi.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
-    Private Declare Function DapiESP Lib "vzdapi.dll" (ByVal Avatar As String, ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Private Declare Function DapiGetText Lib "vzdapi.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
+    Private Declare Function DapiSpeak Lib "vzdapi.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Private Declare Function DapiESP Lib "vzdapi.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal Avatar As String, <MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
 
     ''' <summary>
     ''' Standard Win32 message ids. They are UInteger while the SendMessage overloads take Integer

@@ -12,8 +12,8 @@ Module Module1
     Public AutoActive As String
     Public listDonators As New ArrayList
 
-    Public Declare Function DapiGetText Lib "vzdapi.dll" (ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
-    Public Declare Function DapiSpeak Lib "vzdapi.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Public Declare Function DapiGetText Lib "vzdapi.dll" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
+    Public Declare Function DapiSpeak Lib "vzdapi.dll" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
 
     ''' <summary>
     ''' Waits the given seconds while the window goes on handling its events, so the timers tick

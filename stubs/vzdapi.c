@@ -64,31 +64,12 @@ int DapiStop(void)
     return 1;
 }
 
-/*
- * Mono hands a String over as UTF-8 and, after the call, reads it back from the first N bytes,
- * N being its length in characters; a character outside ASCII takes more bytes than that. So
- * once the line is written, each such character in the buffer becomes one '?', which keeps the
- * read-back whole.
- */
-static void keep_length(char *s)
-{
-    char *out = s, *in = s;
-    size_t len = strlen(s);
-    for (; *in; in++)
-        if ((*in & 0xC0) != 0x80)
-            *out++ = (*in & 0x80) ? '?' : *in;
-    memset(out, 0, len - (size_t)(out - s));
-}
-
 int DapiSpeak(char *text, int timeout)
 {
     char prefix[160];
-    int ok;
     (void)timeout;
     snprintf(prefix, sizeof prefix, "%s: ", avatar());
-    ok = append_line(prefix, text);
-    keep_length(text);
-    return ok;
+    return append_line(prefix, text);
 }
 
 static int is_away(const char *name)
@@ -119,8 +100,6 @@ int DapiESP(char *name, char *text, int timeout)
         popup_count++;
         fprintf(stderr, "vzdapi stand-in: ESP Mail pop-up opened for %s\n", name);
     }
-    keep_length(name);
-    keep_length(text);
     return ok;
 }
 

@@ -63,7 +63,7 @@ Public Class ListTests
         Assert.Equal({"Players not found!"}, Captions)
         Click(main.btnDPCaller)
         Click(main.btnDPCaller)
-        Dim drawn = Chat().Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("ESP to ") AndAlso l.EndsWith(": You have won a prize! ?") OrElse l.EndsWith(": You have won a prize! ³")).
+        Dim drawn = Chat().Split({vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("ESP to ") AndAlso l.EndsWith(": You have won a prize! ³")).
             Select(Function(l) l.Split(":"c)(0).Substring(7)).ToList()
         Assert.Equal({"Alice", "Bob"}, drawn.OrderBy(Function(n) n))
         Dim since = Mark()

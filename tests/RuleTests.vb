@@ -60,6 +60,15 @@ Public Class CheckSendsRuleTests
         Assert.Contains("Host: ** Check OK **", Chat())
     End Sub
 
+    <Fact>
+    Public Sub ANameOutsideAsciiIsKeptAndScored()
+        Dim main = StartGame("Zoë")
+        PlayRound(main, "Zoë", {0, 4, 0, 0, 0})
+        Assert.Equal({"Zoë", "4"}, {Column(main, 0, 0), Column(main, 0, 2)})
+        Assert.Contains("ESP to Zoë: Registration received! ³", Chat())
+        Assert.Contains("ESP to Zoë: Spin|", Chat())
+    End Sub
+
 End Class
 
 Public Class RegisterRuleTests
