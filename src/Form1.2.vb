@@ -332,6 +332,10 @@ Partial Public Class Form1
                     End If
                 Next
 
+                ' A row saved before its first spin has an empty spin column, whose piece "|" is
+                ' skipped above, so the column is added back empty.
+                If listItem.SubItems.Count < 15 Then listItem.SubItems.Add("")
+
             End While
 
             sReader.Close()

@@ -120,3 +120,20 @@ Public Class ScoreRuleTests
     End Sub
 
 End Class
+
+Public Class RecoverRuleTests
+
+    <Fact>
+    Public Sub AGameSavedBeforeRoundOneIsRecoveredWithEveryColumnAndPlaysOn()
+        StartGame("Alice", "Bob")
+        Dim saved = File.ReadAllLines("Bump.lbu")
+        Dim main = StartProgram()
+        File.WriteAllLines("Bump.lbu", saved)
+        Click(main.RecoverToolStripMenuItem)
+        Assert.Equal(15, main.ListView1.Items(0).SubItems.Count)
+        PlayRound(main, "Alice", {1, 4, 0, 0, 0}, "Bob", {1, 6, 0, 0, 0})
+        Assert.Equal({"4", "6"}, {Column(main, 0, 2), Column(main, 1, 2)})
+        Assert.Contains("Host: ** Check OK **", Chat())
+    End Sub
+
+End Class
