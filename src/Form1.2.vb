@@ -40,15 +40,7 @@ Partial Public Class Form1
 
 
             'Macro button tooltips
-            ToolTip1.SetToolTip(btnMacro1, My.Settings.MacroOne)
-            ToolTip1.SetToolTip(btnMacro2, My.Settings.MacroTwo)
-            ToolTip1.SetToolTip(btnMacro3, My.Settings.MacroThree)
-            ToolTip1.SetToolTip(btnMacro4, My.Settings.MacroFour)
-            ToolTip1.SetToolTip(btnMacro5, My.Settings.MacroFive)
-            ToolTip1.SetToolTip(btnMacro6, My.Settings.MacroSix)
-            ToolTip1.SetToolTip(btnMacro7, My.Settings.MacroSeven)
-            ToolTip1.SetToolTip(btnMacro8, My.Settings.MacroEight)
-            ToolTip1.SetToolTip(btnMacro9, My.Settings.MacroNine)
+            SetMacroToolTips()
 
 
             'Game Settings from Settings.settings
@@ -242,6 +234,19 @@ Partial Public Class Form1
 #End Region
 
 #Region "Tools --> Settings --> Macro Settings"
+    ' Each macro button's tooltip shows its macro; Macro Settings' Save calls this again.
+    Public Sub SetMacroToolTips()
+        ToolTip1.SetToolTip(btnMacro1, My.Settings.MacroOne)
+        ToolTip1.SetToolTip(btnMacro2, My.Settings.MacroTwo)
+        ToolTip1.SetToolTip(btnMacro3, My.Settings.MacroThree)
+        ToolTip1.SetToolTip(btnMacro4, My.Settings.MacroFour)
+        ToolTip1.SetToolTip(btnMacro5, My.Settings.MacroFive)
+        ToolTip1.SetToolTip(btnMacro6, My.Settings.MacroSix)
+        ToolTip1.SetToolTip(btnMacro7, My.Settings.MacroSeven)
+        ToolTip1.SetToolTip(btnMacro8, My.Settings.MacroEight)
+        ToolTip1.SetToolTip(btnMacro9, My.Settings.MacroNine)
+    End Sub
+
     'Macro settings window is manually called so that it is not an MDI window,
     'therefore it will be more visibly clear to the window.
     Private Sub MacroSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MacroSettingsToolStripMenuItem.Click

@@ -27,6 +27,7 @@ Public Class Form4
         My.Settings.MacroEight = TextBoxMacro8.Text
         My.Settings.MacroNine = TextBoxMacro9.Text
         My.Settings.Save()
+        Form1.SetMacroToolTips()
         Me.Close()
     End Sub
 

@@ -36,6 +36,7 @@ Public Class DialogTests
         Dim since = Mark()
         Click(main.btnMacro1)
         AssertSpoken(since, "Welcome all", "Good luck")
+        Assert.Equal("Welcome all" & vbCrLf & "Good luck", main.ToolTip1.GetToolTip(main.btnMacro1))
         Dim shown As String = Nothing
         OnDialog = Sub(f)
                        shown = CType(f, Form4).TextBoxMacro1.Text
