@@ -553,7 +553,7 @@ Partial Public Class Form1
         Try
             ' File.CreateText overwrites any existing save, so the file always holds only the
             ' players left in the list.
-            Dim sWrite As StreamWriter = File.CreateText("Bump.lbu")
+            Dim sWrite As StreamWriter = File.CreateText(Application.StartupPath & "\Bump.lbu")
             Dim text As String = ""
             Dim line As String = ""
             For i As Integer = 0 To ListView1.Items.Count - 1

@@ -370,7 +370,7 @@ Partial Public Class Form1
         'Saves List of Players everytime Get Registers is clicked
         Try
             'Create a file to write to.
-            Dim sw As StreamWriter = File.CreateText("Bump.lbu")
+            Dim sw As StreamWriter = File.CreateText(Application.StartupPath & "\Bump.lbu")
             Dim entryline1 As String = ""
             Dim encryptline1 As String = ""
 

@@ -115,9 +115,9 @@ Partial Public Class Form1
     End Sub
     Sub AddScores()
         Try
-            ' CreateText replaces any existing Bump.lbu in the current directory, so the file
+            ' CreateText replaces any existing Bump.lbu in the program folder, so the file
             ' holds only the rows now in the list.
-            Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText("Bump.lbu")
+            Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText(Application.StartupPath & "\Bump.lbu")
             Dim currentPlayer As String = ""
             Dim currentScores As String = ""
             Dim i As Integer

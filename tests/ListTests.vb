@@ -8,6 +8,12 @@ Public Class ListTests
         Dim since = Mark()
         Click(main.btnListPlayers)
         AssertSpoken(since, "Players on the List... ", "Alice", "Bob", "** End of List **", "Number of Players is 2")
+        Directory.SetCurrentDirectory(Path.GetTempPath())
+        Say("ESP from Carol: Register me please!")
+        Click(main.btnGetRegisters)
+        since = Mark()
+        Click(main.btnListPlayers)
+        AssertSpoken(since, "Players on the List... ", "Alice", "Bob", "Carol", "** End of List **", "Number of Players is 3")
     End Sub
 
     <Fact>
