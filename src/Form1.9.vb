@@ -241,7 +241,7 @@ Partial Public Class Form1
                                 ' descending list.
                                 playerTie += 1
                             End If
-                            If playerTie > 0 Then
+                            If playerTie > 0 AndAlso playerTie <= TopNumPlayers Then
                                 lstresults.Add(lst1.SubItems(0).Text & " = " & lst1.SubItems(1).Text)
                             End If
                         Next

@@ -132,6 +132,10 @@ Public Class ScoreListTests
         Dim since = Mark()
         Click(main.ListMonthlyScoresToolStripMenuItem)
         AssertSpoken(since, "Monthly scores are... ", "Bob = 9  tie", "Carol = 9  tie", "Alice = 2", "** End of List **", "Number of Monthly Players is 3")
+        MySettings.Default.TopNumPlayers = 1
+        since = Mark()
+        Click(main.ListMonthlyScoresToolStripMenuItem)
+        AssertSpoken(since, "Monthly scores are... ", "Bob = 9  tie", "Carol = 9  tie", "** End of List **", "Number of Monthly Players is 3")
         Answers.Enqueue(DialogResult.Yes)
         Click(main.DeleteMonthlyScoresToolStripMenuItem)
         Assert.False(File.Exists("Monthly.txt"))
