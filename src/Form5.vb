@@ -36,10 +36,10 @@ Public Class Form5
             intPos = str.IndexOf("<system>: You've received")
             If intPos <> -1 Then
                 'get the latest donated amount
-                str = str.Trim(CChar("."))
+                str = str.Substring(intPos).Trim(CChar("."))
                 arrPayment = str.Split(CChar(" "))
-                ' Index 3 is the amount only when the line begins with the marker text. Words from
-                ' index 6 onward form the avatar name.
+                ' The line is read from the marker on, so index 3 is the amount. Words from index 6
+                ' onward form the avatar name.
                 Amount = arrPayment(3)
                 ' CInt throws on non-numeric text, and Value throws outside the ±1,000,000 range
                 ' set in the designer.

@@ -54,6 +54,9 @@ Public Class DialogTests
         Click(main.JackpotToolStripMenuItem)
         Dim jackpot = MyProject.Forms.Form5
         Assert.True(jackpot.Visible)
+        Say("12:01 <system>: You've received 7 tokens from Cy.")
+        Click(jackpot.btnGetTokens)
+        Assert.Equal({"Cy", "7"}, {jackpot.TextBoxAvieName.Text, jackpot.NumericUpDownAmountDonated.Value.ToString()})
         Say("<system>: You've received 5 tokens from Ann.", "<system>: You've received 25 tokens from Bob Smith.")
         Click(jackpot.btnGetTokens)
         Assert.Equal("Bob Smith", jackpot.TextBoxAvieName.Text)
