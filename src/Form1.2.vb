@@ -268,82 +268,80 @@ Partial Public Class Form1
         ListView1.Items.Clear()
 
         Try
-            Dim sReader As StreamReader
+            Using sReader As New StreamReader(Application.StartupPath + "\Bump.lbu")
 
-            sReader = New StreamReader(Application.StartupPath + "\Bump.lbu")
+                Dim line As String = ""
+                Dim lineDecrypted As String = ""
+                Dim x As Integer
+                Dim arrData As String()
 
-            Dim line As String = ""
-            Dim lineDecrypted As String = ""
-            Dim x As Integer
-            Dim arrData As String()
+                ' Each line is one player, decrypted with DecryptSpin. It must have at least 13
+                ' "|"-separated fields or the indexing below throws into the catch.
+                While sReader.Peek <> -1
 
-            ' Each line is one player, decrypted with DecryptSpin. It must have at least 13
-            ' "|"-separated fields or the indexing below throws into the catch.
-            While sReader.Peek <> -1
+                    line = sReader.ReadLine
 
-                line = sReader.ReadLine
+                    lineDecrypted = DecryptSpin(line)
 
-                lineDecrypted = DecryptSpin(line)
+                    Dim listItem As New ListViewItem
+                    arrData = lineDecrypted.Split("|"c)
+                    listItem.Text = arrData(0).ToString
+                    ListView1.Items.Add(listItem)
+                    listItem.SubItems.Add(arrData(1).ToString)
+                    listItem.SubItems.Add(arrData(2).ToString)
+                    listItem.SubItems.Add(arrData(3).ToString)
+                    ' The round label is overwritten on every line, so it ends up holding the round
+                    ' column of the last line read.
+                    lblRound.Text = arrData(3).ToString
+                    listItem.SubItems.Add(arrData(4).ToString)
+                    listItem.SubItems.Add(arrData(5).ToString)
+                    listItem.SubItems.Add(arrData(6).ToString)
+                    listItem.SubItems.Add(arrData(7).ToString)
+                    listItem.SubItems.Add(arrData(8).ToString)
+                    listItem.SubItems.Add(arrData(9).ToString)
+                    listItem.SubItems.Add(arrData(10).ToString)
+                    listItem.SubItems.Add(arrData(11).ToString)
+                    listItem.SubItems.Add(arrData(12).ToString)
 
-                Dim listItem As New ListViewItem
-                arrData = lineDecrypted.Split("|"c)
-                listItem.Text = arrData(0).ToString
-                ListView1.Items.Add(listItem)
-                listItem.SubItems.Add(arrData(1).ToString)
-                listItem.SubItems.Add(arrData(2).ToString)
-                listItem.SubItems.Add(arrData(3).ToString)
-                ' The round label is overwritten on every line, so it ends up holding the round
-                ' column of the last line read.
-                lblRound.Text = arrData(3).ToString
-                listItem.SubItems.Add(arrData(4).ToString)
-                listItem.SubItems.Add(arrData(5).ToString)
-                listItem.SubItems.Add(arrData(6).ToString)
-                listItem.SubItems.Add(arrData(7).ToString)
-                listItem.SubItems.Add(arrData(8).ToString)
-                listItem.SubItems.Add(arrData(9).ToString)
-                listItem.SubItems.Add(arrData(10).ToString)
-                listItem.SubItems.Add(arrData(11).ToString)
-                listItem.SubItems.Add(arrData(12).ToString)
+                    Dim s As String = ""
 
-                Dim s As String = ""
+                    ' Fields 14 onward are joined back together, each with a leading "|", and the
+                    ' result is split on "||". Field 13 is not read here.
+                    For x = 14 To arrData.Length - 1
 
-                ' Fields 14 onward are joined back together, each with a leading "|", and the
-                ' result is split on "||". Field 13 is not read here.
-                For x = 14 To arrData.Length - 1
+                        s = s + "|" + arrData(x)
 
-                    s = s + "|" + arrData(x)
+                    Next
 
-                Next
+                    ' Example: if fields 14 onward are "A" and "", s is "|A|". That holds no "||", so
+                    ' one piece "|A|" is produced.
+                    Dim arrDPWinners As New List(Of String)(s.Split(New String() {"||"}, StringSplitOptions.None))
 
-                ' Example: if fields 14 onward are "A" and "", s is "|A|". That holds no "||", so
-                ' one piece "|A|" is produced.
-                Dim arrDPWinners As New List(Of String)(s.Split(New String() {"||"}, StringSplitOptions.None))
+                    ' Only the first piece is added, with "|" appended. In the example above this adds
+                    ' the subitem "|A||".
+                    For Each DPWinner As String In arrDPWinners
+                        listItem.SubItems.Add(DPWinner & "|".ToString)
+                        Exit For
+                    Next
 
-                ' Only the first piece is added, with "|" appended. In the example above this adds
-                ' the subitem "|A||".
-                For Each DPWinner As String In arrDPWinners
-                    listItem.SubItems.Add(DPWinner & "|".ToString)
-                    Exit For
-                Next
+                    ' Pieces that start with "|" are skipped. Every other piece loses its last
+                    ' character before it is added, so an empty piece here would throw.
+                    For Each DPWinner As String In arrDPWinners
+                        If DPWinner.ToString.StartsWith("|") Then
+                        Else
 
-                ' Pieces that start with "|" are skipped. Every other piece loses its last
-                ' character before it is added, so an empty piece here would throw.
-                For Each DPWinner As String In arrDPWinners
-                    If DPWinner.ToString.StartsWith("|") Then
-                    Else
+                            DPWinner = DPWinner.Remove(DPWinner.Length - 1)
+                            listItem.SubItems.Add(DPWinner.ToString)
+                        End If
+                    Next
 
-                        DPWinner = DPWinner.Remove(DPWinner.Length - 1)
-                        listItem.SubItems.Add(DPWinner.ToString)
-                    End If
-                Next
+                    ' A row saved before its first spin has an empty spin column, whose piece "|" is
+                    ' skipped above, so the column is added back empty.
+                    If listItem.SubItems.Count < 15 Then listItem.SubItems.Add("")
 
-                ' A row saved before its first spin has an empty spin column, whose piece "|" is
-                ' skipped above, so the column is added back empty.
-                If listItem.SubItems.Count < 15 Then listItem.SubItems.Add("")
+                End While
 
-            End While
-
-            sReader.Close()
+            End Using
 
         Catch ex As Exception
             ' Any failure here is only reported. Execution goes on to enable the game buttons and
@@ -553,25 +551,25 @@ Partial Public Class Form1
         Try
             ' File.CreateText overwrites any existing save, so the file always holds only the
             ' players left in the list.
-            Dim sWrite As StreamWriter = File.CreateText(Application.StartupPath & "\Bump.lbu")
-            Dim text As String = ""
-            Dim line As String = ""
-            For i As Integer = 0 To ListView1.Items.Count - 1
-                ' Create an instance of the ListViewitem class.
-                Dim lv As ListViewItem
-                lv = Me.ListView1.Items(i)
+            Using sWrite As StreamWriter = File.CreateText(Application.StartupPath & "\Bump.lbu")
+                Dim text As String = ""
+                Dim line As String = ""
+                For i As Integer = 0 To ListView1.Items.Count - 1
+                    ' Create an instance of the ListViewitem class.
+                    Dim lv As ListViewItem
+                    lv = Me.ListView1.Items(i)
 
-                ' Each line writes subitems 0 to 14 joined by "|" with a trailing "|". Every item
-                ' needs at least 15 subitems, or the index throws and the message box below shows
-                ' the error.
-                text = lv.SubItems(0).Text & "|" & lv.SubItems(1).Text & "|" & lv.SubItems(2).Text & "|" & lv.SubItems(3).Text & "|" & lv.SubItems(4).Text & "|" & lv.SubItems(5).Text & "|" & lv.SubItems(6).Text & "|" & lv.SubItems(7).Text & "|" & lv.SubItems(8).Text & "|" & lv.SubItems(9).Text & "|" & lv.SubItems(10).Text & "|" & lv.SubItems(11).Text & "|" & lv.SubItems(12).Text & "|" & lv.SubItems(13).Text & "|" & lv.SubItems(14).Text & "|"
-                ' Lines are stored encrypted. Recover reads them back through DecryptSpin.
-                line = EncryptSpin(text)
+                    ' Each line writes subitems 0 to 14 joined by "|" with a trailing "|". Every item
+                    ' needs at least 15 subitems, or the index throws and the message box below shows
+                    ' the error.
+                    text = lv.SubItems(0).Text & "|" & lv.SubItems(1).Text & "|" & lv.SubItems(2).Text & "|" & lv.SubItems(3).Text & "|" & lv.SubItems(4).Text & "|" & lv.SubItems(5).Text & "|" & lv.SubItems(6).Text & "|" & lv.SubItems(7).Text & "|" & lv.SubItems(8).Text & "|" & lv.SubItems(9).Text & "|" & lv.SubItems(10).Text & "|" & lv.SubItems(11).Text & "|" & lv.SubItems(12).Text & "|" & lv.SubItems(13).Text & "|" & lv.SubItems(14).Text & "|"
+                    ' Lines are stored encrypted. Recover reads them back through DecryptSpin.
+                    line = EncryptSpin(text)
 
-                sWrite.WriteLine(line)
+                    sWrite.WriteLine(line)
 
-            Next i
-            sWrite.Close()
+                Next i
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -370,22 +370,22 @@ Partial Public Class Form1
         'Saves List of Players everytime Get Registers is clicked
         Try
             'Create a file to write to.
-            Dim sw As StreamWriter = File.CreateText(Application.StartupPath & "\Bump.lbu")
-            Dim entryline1 As String = ""
-            Dim encryptline1 As String = ""
+            Using sw As StreamWriter = File.CreateText(Application.StartupPath & "\Bump.lbu")
+                Dim entryline1 As String = ""
+                Dim encryptline1 As String = ""
 
-            For listCount_I As Integer = 0 To ListView1.Items.Count - 1
-                Dim entryitem As ListViewItem = ListView1.Items(listCount_I)
+                For listCount_I As Integer = 0 To ListView1.Items.Count - 1
+                    Dim entryitem As ListViewItem = ListView1.Items(listCount_I)
 
-                entryline1 = entryitem.SubItems(0).Text & "|" & entryitem.SubItems(1).Text & "|" & entryitem.SubItems(2).Text & "|" & entryitem.SubItems(3).Text & "|" & entryitem.SubItems(4).Text & "|" & entryitem.SubItems(5).Text & "|" & entryitem.SubItems(6).Text & "|" & entryitem.SubItems(7).Text & "|" & entryitem.SubItems(8).Text & "|" & entryitem.SubItems(9).Text & "|" & entryitem.SubItems(10).Text & "|" & entryitem.SubItems(11).Text & "|" & entryitem.SubItems(12).Text & "|" & entryitem.SubItems(13).Text & "|" & entryitem.SubItems(14).Text & "|"
+                    entryline1 = entryitem.SubItems(0).Text & "|" & entryitem.SubItems(1).Text & "|" & entryitem.SubItems(2).Text & "|" & entryitem.SubItems(3).Text & "|" & entryitem.SubItems(4).Text & "|" & entryitem.SubItems(5).Text & "|" & entryitem.SubItems(6).Text & "|" & entryitem.SubItems(7).Text & "|" & entryitem.SubItems(8).Text & "|" & entryitem.SubItems(9).Text & "|" & entryitem.SubItems(10).Text & "|" & entryitem.SubItems(11).Text & "|" & entryitem.SubItems(12).Text & "|" & entryitem.SubItems(13).Text & "|" & entryitem.SubItems(14).Text & "|"
 
-                ' Each row is encrypted on its own line, and DecryptSpin must reverse EncryptSpin
-                ' line by line for the list to be read back.
-                encryptline1 = EncryptSpin(entryline1)
-                sw.WriteLine(encryptline1)
+                    ' Each row is encrypted on its own line, and DecryptSpin must reverse EncryptSpin
+                    ' line by line for the list to be read back.
+                    encryptline1 = EncryptSpin(entryline1)
+                    sw.WriteLine(encryptline1)
 
-            Next listCount_I
-            sw.Close()
+                Next listCount_I
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

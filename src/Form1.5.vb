@@ -117,20 +117,20 @@ Partial Public Class Form1
         Try
             ' CreateText replaces any existing Bump.lbu in the program folder, so the file
             ' holds only the rows now in the list.
-            Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText(Application.StartupPath & "\Bump.lbu")
-            Dim currentPlayer As String = ""
-            Dim currentScores As String = ""
-            Dim i As Integer
-            Dim anItem As ListViewItem
-            For i = 0 To ListView1.Items.Count - 1
-                anItem = ListView1.Items(i)
-                ' Each row is written as its 15 columns joined by "|" with a trailing "|", then
-                ' encoded one row per line; every row must have at least 15 subitems.
-                currentPlayer = anItem.SubItems.Item(0).Text + "|" + anItem.SubItems.Item(1).Text + "|" + anItem.SubItems.Item(2).Text + "|" + anItem.SubItems.Item(3).Text + "|" + anItem.SubItems.Item(4).Text + "|" + anItem.SubItems.Item(5).Text + "|" + anItem.SubItems.Item(6).Text + "|" + anItem.SubItems.Item(7).Text + "|" + anItem.SubItems.Item(8).Text + "|" + anItem.SubItems.Item(9).Text + "|" + anItem.SubItems.Item(10).Text + "|" + anItem.SubItems.Item(11).Text + "|" + anItem.SubItems.Item(12).Text + "|" + anItem.SubItems.Item(13).Text + "|" + anItem.SubItems.Item(14).Text + "|"
-                currentScores = EncryptSpin(currentPlayer)
-                objWriter.WriteLine(currentScores)
-            Next
-            objWriter.Close()
+            Using objWriter As System.IO.StreamWriter = System.IO.File.CreateText(Application.StartupPath & "\Bump.lbu")
+                Dim currentPlayer As String = ""
+                Dim currentScores As String = ""
+                Dim i As Integer
+                Dim anItem As ListViewItem
+                For i = 0 To ListView1.Items.Count - 1
+                    anItem = ListView1.Items(i)
+                    ' Each row is written as its 15 columns joined by "|" with a trailing "|", then
+                    ' encoded one row per line; every row must have at least 15 subitems.
+                    currentPlayer = anItem.SubItems.Item(0).Text + "|" + anItem.SubItems.Item(1).Text + "|" + anItem.SubItems.Item(2).Text + "|" + anItem.SubItems.Item(3).Text + "|" + anItem.SubItems.Item(4).Text + "|" + anItem.SubItems.Item(5).Text + "|" + anItem.SubItems.Item(6).Text + "|" + anItem.SubItems.Item(7).Text + "|" + anItem.SubItems.Item(8).Text + "|" + anItem.SubItems.Item(9).Text + "|" + anItem.SubItems.Item(10).Text + "|" + anItem.SubItems.Item(11).Text + "|" + anItem.SubItems.Item(12).Text + "|" + anItem.SubItems.Item(13).Text + "|" + anItem.SubItems.Item(14).Text + "|"
+                    currentScores = EncryptSpin(currentPlayer)
+                    objWriter.WriteLine(currentScores)
+                Next
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -422,37 +422,37 @@ Partial Public Class Form1
             Try
                 ' The round file is read from the application's startup folder, not from the
                 ' current directory.
-                Dim sr As New System.IO.StreamReader(Application.StartupPath & "\Bump.lbu")
-                Dim line As String = ""
-                Dim source As String = ""
-                Dim FoundOne As Boolean = False
-                ' Peek returns -1 at end of stream, so every line of the file is processed.
-                Do While sr.Peek <> -1
-                    line = sr.ReadLine()
-                    Dim nline As String
-                    ' Each line is passed through DecryptSpin before splitting. The split expects
-                    ' at least 12 pipe-delimited fields.
-                    source = DecryptSpin(line)
-                    Fields = source.Split("|"c)
-                    nline = Fields(0).ToString
-                    ' Field 11 is compared as text. Any value other than exactly "0", including
-                    ' "00" or blank, counts as a penalty.
-                    Dim thisnum As String = Fields(11).ToString
-                    If thisnum <> "0" Then
-                        FoundOne = True
-                        Call DapiSpeak(nline, 5000)
+                Using sr As New System.IO.StreamReader(Application.StartupPath & "\Bump.lbu")
+                    Dim line As String = ""
+                    Dim source As String = ""
+                    Dim FoundOne As Boolean = False
+                    ' Peek returns -1 at end of stream, so every line of the file is processed.
+                    Do While sr.Peek <> -1
+                        line = sr.ReadLine()
+                        Dim nline As String
+                        ' Each line is passed through DecryptSpin before splitting. The split expects
+                        ' at least 12 pipe-delimited fields.
+                        source = DecryptSpin(line)
+                        Fields = source.Split("|"c)
+                        nline = Fields(0).ToString
+                        ' Field 11 is compared as text. Any value other than exactly "0", including
+                        ' "00" or blank, counts as a penalty.
+                        Dim thisnum As String = Fields(11).ToString
+                        If thisnum <> "0" Then
+                            FoundOne = True
+                            Call DapiSpeak(nline, 5000)
+                            Delay(TalkDelay)
+                        End If
+                    Loop
+                    ' Set only when at least one player qualified, so this fallback line is spoken for
+                    ' an empty file as well.
+                    If FoundOne = False Then
+
+                        logLn = "* No Player got a Bully this Round *"
+                        Call DapiSpeak(logLn, 5000)
                         Delay(TalkDelay)
                     End If
-                Loop
-                ' Set only when at least one player qualified, so this fallback line is spoken for
-                ' an empty file as well.
-                If FoundOne = False Then
-
-                    logLn = "* No Player got a Bully this Round *"
-                    Call DapiSpeak(logLn, 5000)
-                    Delay(TalkDelay)
-                End If
-                sr.Close()
+                End Using
 
 
 

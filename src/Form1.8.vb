@@ -242,41 +242,41 @@ Partial Public Class Form1
         Try
             ' Bump.lbu is read from the program folder. Each line goes through DecryptSpin before
             ' it is split on "|".
-            Dim mySR As New StreamReader(Application.StartupPath & "\Bump.lbu")
-            Dim sLine As String = ""
-            Dim strResult As String
-            Dim spinResult As String = ""
-            Dim playerSplit As String()
-            Dim bumpeeR As String
-            Dim rainbowMarbles As Boolean = False
+            Using mySR As New StreamReader(Application.StartupPath & "\Bump.lbu")
+                Dim sLine As String = ""
+                Dim strResult As String
+                Dim spinResult As String = ""
+                Dim playerSplit As String()
+                Dim bumpeeR As String
+                Dim rainbowMarbles As Boolean = False
 
-            Do While mySR.Peek() <> -1
-                sLine = mySR.ReadLine
-                spinResult = DecryptSpin(sLine)
-                playerSplit = spinResult.Split("|"c)
-                bumpeeR = playerSplit(0).ToString
-                ' Field 0 is the player and field 9 is this round's rainbow count. A line with
-                ' fewer than ten fields throws and ends the listing.
-                strResult = playerSplit(9).ToString
-                ' This is a text test, so only exactly "0" is skipped; "00" or " 0" would still be
-                ' announced.
-                If strResult <> "0" Then
-                    rainbowMarbles = True
-                    total = bumpeeR & " - " & strResult
+                Do While mySR.Peek() <> -1
+                    sLine = mySR.ReadLine
+                    spinResult = DecryptSpin(sLine)
+                    playerSplit = spinResult.Split("|"c)
+                    bumpeeR = playerSplit(0).ToString
+                    ' Field 0 is the player and field 9 is this round's rainbow count. A line with
+                    ' fewer than ten fields throws and ends the listing.
+                    strResult = playerSplit(9).ToString
+                    ' This is a text test, so only exactly "0" is skipped; "00" or " 0" would still be
+                    ' announced.
+                    If strResult <> "0" Then
+                        rainbowMarbles = True
+                        total = bumpeeR & " - " & strResult
+                        DapiSpeak(total, 5000)
+                        Delay(TalkDelay)
+                    End If
+                Loop
+
+                ' The flag stays False only when every record read had "0", and that includes an empty
+                ' file.
+                If rainbowMarbles = False Then
+                    total = "* No Rainbow Marbles this Round *"
                     DapiSpeak(total, 5000)
                     Delay(TalkDelay)
                 End If
-            Loop
-
-            ' The flag stays False only when every record read had "0", and that includes an empty
-            ' file.
-            If rainbowMarbles = False Then
-                total = "* No Rainbow Marbles this Round *"
-                DapiSpeak(total, 5000)
-                Delay(TalkDelay)
-            End If
-            'Stop reading from the file
-            mySR.Close()
+                'Stop reading from the file
+            End Using
 
         Catch ex As Exception
             MessageBox.Show("Error reading file." & ex.Message)
@@ -304,36 +304,36 @@ Partial Public Class Form1
         DapiSpeak(total, 5000)
         Delay(TalkDelay)
         Try
-            Dim mySR As New StreamReader(Application.StartupPath & "\Bump.lbu")
-            Dim sLine As String = ""
-            Dim strResult As String
-            Dim spinResult As String = ""
-            Dim playerSplit As String()
-            Dim bumpeeR As String
-            Dim isBlack As Boolean = False
+            Using mySR As New StreamReader(Application.StartupPath & "\Bump.lbu")
+                Dim sLine As String = ""
+                Dim strResult As String
+                Dim spinResult As String = ""
+                Dim playerSplit As String()
+                Dim bumpeeR As String
+                Dim isBlack As Boolean = False
 
-            Do While mySR.Peek() <> -1
-                sLine = mySR.ReadLine
-                spinResult = DecryptSpin(sLine)
-                playerSplit = spinResult.Split("|"c)
-                bumpeeR = playerSplit(0).ToString
-                ' Field 12 holds this round's black count, so every line needs at least 13 fields.
-                strResult = playerSplit(12).ToString
-                If strResult <> "0" Then
-                    isBlack = True
-                    total = bumpeeR & " - " & strResult
+                Do While mySR.Peek() <> -1
+                    sLine = mySR.ReadLine
+                    spinResult = DecryptSpin(sLine)
+                    playerSplit = spinResult.Split("|"c)
+                    bumpeeR = playerSplit(0).ToString
+                    ' Field 12 holds this round's black count, so every line needs at least 13 fields.
+                    strResult = playerSplit(12).ToString
+                    If strResult <> "0" Then
+                        isBlack = True
+                        total = bumpeeR & " - " & strResult
+                        DapiSpeak(total, 5000)
+                        Delay(TalkDelay)
+                    End If
+                Loop
+
+                If isBlack = False Then
+                    total = "* No Black Marbles this Round *"
                     DapiSpeak(total, 5000)
                     Delay(TalkDelay)
                 End If
-            Loop
-
-            If isBlack = False Then
-                total = "* No Black Marbles this Round *"
-                DapiSpeak(total, 5000)
-                Delay(TalkDelay)
-            End If
-            'Stop reading from the file
-            mySR.Close()
+                'Stop reading from the file
+            End Using
 
         Catch ex As Exception
             MessageBox.Show("Error reading file." & ex.Message)

@@ -97,21 +97,21 @@ Partial Public Class Form1
     Private Sub LoadData()
         dicPlayer.Clear()
         If File.Exists("Monthly.txt") Then
-            Dim reader As New IO.StreamReader("Monthly.txt")
-            Dim fileLine As String = ""
-            fileLine = reader.ReadLine()
-            ' ReadLine returns Nothing at end of file. VB string comparison treats Nothing as
-            ' equal to "", so a blank line also ends the loop.
-            While Not fileLine = Nothing
-                If Not fileLine = "" Then
-                    ' Lines are "name|score|". The trailing pipe gives an empty third element,
-                    ' which is ignored. A name repeated in the file makes Add throw.
-                    Dim fileLineSplit() As String = fileLine.Split("|")
-                    dicPlayer.Add(fileLineSplit(0), CInt(fileLineSplit(1)))
-                End If
+            Using reader As New IO.StreamReader("Monthly.txt")
+                Dim fileLine As String = ""
                 fileLine = reader.ReadLine()
-            End While
-            reader.Close()
+                ' ReadLine returns Nothing at end of file. VB string comparison treats Nothing as
+                ' equal to "", so a blank line also ends the loop.
+                While Not fileLine = Nothing
+                    If Not fileLine = "" Then
+                        ' Lines are "name|score|". The trailing pipe gives an empty third element,
+                        ' which is ignored. A name repeated in the file makes Add throw.
+                        Dim fileLineSplit() As String = fileLine.Split("|")
+                        dicPlayer.Add(fileLineSplit(0), CInt(fileLineSplit(1)))
+                    End If
+                    fileLine = reader.ReadLine()
+                End While
+            End Using
         End If
     End Sub
     ''' <summary>
@@ -177,17 +177,17 @@ Partial Public Class Form1
         If File.Exists("Monthly.txt") Then
             Try
                 ListView2.Items.Clear()
-                Dim reader As New StreamReader("Monthly.txt")
-                Dim StrLine As String()
-                While reader.Peek <> -1
-                    Dim Lstitem As New ListViewItem
-                    ' A line without a "|" makes StrLine(1) throw, and the Catch below reports it.
-                    StrLine = reader.ReadLine().Split("|"c)
-                    Lstitem.Text = StrLine(0).ToString
-                    ListView2.Items.Add(Lstitem)
-                    Lstitem.SubItems.Add(StrLine(1).ToString)
-                End While
-                reader.Close()
+                Using reader As New StreamReader("Monthly.txt")
+                    Dim StrLine As String()
+                    While reader.Peek <> -1
+                        Dim Lstitem As New ListViewItem
+                        ' A line without a "|" makes StrLine(1) throw, and the Catch below reports it.
+                        StrLine = reader.ReadLine().Split("|"c)
+                        Lstitem.Text = StrLine(0).ToString
+                        ListView2.Items.Add(Lstitem)
+                        Lstitem.SubItems.Add(StrLine(1).ToString)
+                    End While
+                End Using
             Catch ex As Exception
                 MessageBox.Show("Error reading file." & ex.Message)
             End Try
