@@ -344,9 +344,11 @@ Partial Public Class Form1
             End Using
 
         Catch ex As Exception
-            ' Any failure here is only reported. Execution goes on to enable the game buttons and
-            ' read the round from lblRound.
+            ' A missing or unreadable save is reported and nothing is recovered: the rows read so
+            ' far are dropped and the game buttons stay as they were.
             MessageBox.Show("Error reading file." & ex.Message)
+            ListView1.Items.Clear()
+            Exit Sub
         End Try
 
 

@@ -81,6 +81,10 @@ Public Class PlayerListTests
                                           MySettings.Default.JackpotTotal = 30
                                           MySettings.Default.DPWinners = New ArrayList From {"Bob|1|9"}
                                       End Sub)
+        File.WriteAllLines("Bump.lbu", {saved(0), "x"})
+        Click(main.RecoverToolStripMenuItem)
+        Assert.Equal(0, main.ListView1.Items.Count)
+        Assert.DoesNotContain("Recovery Successful!", Chat())
         File.WriteAllLines("Bump.lbu", saved)
         Click(main.RecoverToolStripMenuItem)
         Assert.Equal(rows, main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))))
