@@ -97,6 +97,7 @@ Public Class GameFlowTests
     <Fact>
     Public Sub CheckSendsWithoutPlayersWarns()
         Dim main = StartProgram()
+        File.WriteAllText("Bump.lbu", "")
         Click(main.RecoverToolStripMenuItem)
         Captions.Clear()
         Click(main.btnCheckSends)
