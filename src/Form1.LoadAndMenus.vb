@@ -285,23 +285,23 @@ Partial Public Class Form1
 
                     Dim listItem As New ListViewItem
                     arrData = lineDecrypted.Split("|"c)
-                    listItem.Text = arrData(0).ToString
+                    listItem.Text = arrData(0)
                     ListView1.Items.Add(listItem)
-                    listItem.SubItems.Add(arrData(1).ToString)
-                    listItem.SubItems.Add(arrData(2).ToString)
-                    listItem.SubItems.Add(arrData(3).ToString)
+                    listItem.SubItems.Add(arrData(1))
+                    listItem.SubItems.Add(arrData(2))
+                    listItem.SubItems.Add(arrData(3))
                     ' The round label is overwritten on every line, so it ends up holding the round
                     ' column of the last line read.
-                    lblRound.Text = arrData(3).ToString
-                    listItem.SubItems.Add(arrData(4).ToString)
-                    listItem.SubItems.Add(arrData(5).ToString)
-                    listItem.SubItems.Add(arrData(6).ToString)
-                    listItem.SubItems.Add(arrData(7).ToString)
-                    listItem.SubItems.Add(arrData(8).ToString)
-                    listItem.SubItems.Add(arrData(9).ToString)
-                    listItem.SubItems.Add(arrData(10).ToString)
-                    listItem.SubItems.Add(arrData(11).ToString)
-                    listItem.SubItems.Add(arrData(12).ToString)
+                    lblRound.Text = arrData(3)
+                    listItem.SubItems.Add(arrData(4))
+                    listItem.SubItems.Add(arrData(5))
+                    listItem.SubItems.Add(arrData(6))
+                    listItem.SubItems.Add(arrData(7))
+                    listItem.SubItems.Add(arrData(8))
+                    listItem.SubItems.Add(arrData(9))
+                    listItem.SubItems.Add(arrData(10))
+                    listItem.SubItems.Add(arrData(11))
+                    listItem.SubItems.Add(arrData(12))
 
                     Dim s As String = ""
 
@@ -320,18 +320,18 @@ Partial Public Class Form1
                     ' Only the first piece is added, with "|" appended. In the example above this adds
                     ' the subitem "|A||".
                     For Each DPWinner As String In arrDPWinners
-                        listItem.SubItems.Add(DPWinner & "|".ToString)
+                        listItem.SubItems.Add(DPWinner & "|")
                         Exit For
                     Next
 
                     ' Pieces that start with "|" are skipped. Every other piece loses its last
                     ' character before it is added, so an empty piece here would throw.
                     For Each DPWinner As String In arrDPWinners
-                        If DPWinner.ToString.StartsWith("|") Then
+                        If DPWinner.StartsWith("|") Then
                         Else
 
                             DPWinner = DPWinner.Remove(DPWinner.Length - 1)
-                            listItem.SubItems.Add(DPWinner.ToString)
+                            listItem.SubItems.Add(DPWinner)
                         End If
                     Next
 

@@ -254,10 +254,10 @@ Partial Public Class Form1
                     sLine = mySR.ReadLine
                     spinResult = DecryptSpin(sLine)
                     playerSplit = spinResult.Split("|"c)
-                    bumpeeR = playerSplit(0).ToString
+                    bumpeeR = playerSplit(0)
                     ' Field 0 is the player and field 9 is this round's rainbow count. A line with
                     ' fewer than ten fields throws and ends the listing.
-                    strResult = playerSplit(9).ToString
+                    strResult = playerSplit(9)
                     ' This is a text test, so only exactly "0" is skipped; "00" or " 0" would still be
                     ' announced.
                     If strResult <> "0" Then
@@ -316,9 +316,9 @@ Partial Public Class Form1
                     sLine = mySR.ReadLine
                     spinResult = DecryptSpin(sLine)
                     playerSplit = spinResult.Split("|"c)
-                    bumpeeR = playerSplit(0).ToString
+                    bumpeeR = playerSplit(0)
                     ' Field 12 holds this round's black count, so every line needs at least 13 fields.
-                    strResult = playerSplit(12).ToString
+                    strResult = playerSplit(12)
                     If strResult <> "0" Then
                         isBlack = True
                         total = bumpeeR & " - " & strResult

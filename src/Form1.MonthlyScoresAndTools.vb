@@ -183,9 +183,9 @@ Partial Public Class Form1
                         Dim Lstitem As New ListViewItem
                         ' A line without a "|" makes StrLine(1) throw, and the Catch below reports it.
                         StrLine = reader.ReadLine().Split("|"c)
-                        Lstitem.Text = StrLine(0).ToString
+                        Lstitem.Text = StrLine(0)
                         ListView2.Items.Add(Lstitem)
-                        Lstitem.SubItems.Add(StrLine(1).ToString)
+                        Lstitem.SubItems.Add(StrLine(1))
                     End While
                 End Using
             Catch ex As Exception

@@ -73,7 +73,7 @@ Partial Public Class Form1
                 ' The host name is taken to be everything before the first colon of the banner
                 ' line.
                 Dim strSplit() As String = strLine.Split(":")
-                Dim strCallerID As String = strSplit(0).Substring(0)
+                Dim strCallerID As String = strSplit(0)
                 Dim CIDFound As Boolean = False
                 Dim entry As String = strCallerID
                 NewHostName = entry
@@ -183,7 +183,7 @@ Partial Public Class Form1
 
             If intNewLineIndex <> -1 Then
                 Dim strSplit() As String = strLine.Split(":")
-                Dim strCallerID As String = strSplit(0).Substring(0)
+                Dim strCallerID As String = strSplit(0)
                 Dim CIDFound As Boolean = False
                 Dim entry As String = strCallerID
                 NewHostName = entry
@@ -242,7 +242,7 @@ Partial Public Class Form1
 
             If intNewLineIndex <> -1 Then
                 Dim strSplit() As String = strLine.Split(":")
-                Dim strCallerID As String = strSplit(0).Substring(0)
+                Dim strCallerID As String = strSplit(0)
                 Dim CIDFound As Boolean = False
                 Dim entry As String = strCallerID
                 NewHostName = entry
@@ -420,7 +420,7 @@ Partial Public Class Form1
                     s = sr.ReadLine()
                     dlcrypt = DecryptSpin(s)
                     split = dlcrypt.Split("|")
-                    part = split(0).ToString
+                    part = split(0)
                     DapiSpeak(part, 5000)
                     Delay(TalkDelay)
                 End While

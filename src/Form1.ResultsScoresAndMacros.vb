@@ -30,7 +30,7 @@ Partial Public Class Form1
         ' replaces the text box contents, whose Lines are then scanned.
         Dim String1 As Object = New [String](ControlChars.NullChar, 32678)
         Dim AllText As String = String1
-        RichTextBox1.Text = DapiGetText(AllText.ToString, Len(String1), 5000)
+        RichTextBox1.Text = DapiGetText(AllText, Len(String1), 5000)
         peopleSent = 0
         peopleNotSent = 0
         Dim isEndOfRound As Boolean = False
@@ -55,11 +55,11 @@ Partial Public Class Form1
                     End If
                     ' The last character of the decoded body must equal the LastCharacter setting;
                     ' it is stripped before splitting, so it never becomes part of the last field.
-                    personsCharacter = personsBody.Substring(personsBody.Length - &H1)
+                    personsCharacter = personsBody.Substring(personsBody.Length - 1)
                     If personsCharacter <> My.Settings.LastCharacter Then
                         Exit For
                     End If
-                    personsBody = personsBody.Remove(personsBody.Length - &H1)
+                    personsBody = personsBody.Remove(personsBody.Length - 1)
 
                     playerMessage = personsBody.Split("|")
                     ' The row updated is the one this player's prefix was built from.
@@ -284,7 +284,7 @@ Partial Public Class Form1
                 ' line is spoken instead.
                 If playersPoint.Key <> 0 Then
                     showBumps = True
-                    tmpStr = CType(playersPoint.Key & " - " & playersPoint.Value, String)
+                    tmpStr = playersPoint.Key & " - " & playersPoint.Value
                     DapiSpeak(tmpStr, 5000)
                     Delay(TalkDelay)
 
@@ -491,7 +491,7 @@ Partial Public Class Form1
             Dim strDPRndMsg As Object
             strDPRndMsg = names(rndMsg)
             Dim msg() As String = strDPRndMsg.Split("|")
-            Dim strNum As String = msg(0).Substring(0)
+            Dim strNum As String = msg(0)
             list.Add(strDPRndMsg)
             ' The winner is saved to settings before being announced, so the record survives a
             ' restart even if the announcement is cut short.

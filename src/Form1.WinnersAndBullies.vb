@@ -434,10 +434,10 @@ Partial Public Class Form1
                         ' at least 12 pipe-delimited fields.
                         source = DecryptSpin(line)
                         Fields = source.Split("|"c)
-                        nline = Fields(0).ToString
+                        nline = Fields(0)
                         ' Field 11 is compared as text. Any value other than exactly "0", including
                         ' "00" or blank, counts as a penalty.
-                        Dim thisnum As String = Fields(11).ToString
+                        Dim thisnum As String = Fields(11)
                         If thisnum <> "0" Then
                             FoundOne = True
                             Call DapiSpeak(nline, 5000)
