@@ -30,7 +30,7 @@ Partial Class Form1
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RecoverToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.RecoverToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ViewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AlwaysOnTopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -50,7 +50,7 @@ Partial Class Form1
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.AboutBumpHosterToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.lblTime = New System.Windows.Forms.Label()
         Me.lblRounds = New System.Windows.Forms.Label()
@@ -86,14 +86,14 @@ Partial Class Form1
         Me.btnListBumps = New System.Windows.Forms.Button()
         Me.ContextMenuStrip4 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ListTotalBumpsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ListTotalRainbowsToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
         Me.ListRoundRainbowsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ListTotalRainbowsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnCheckSends = New System.Windows.Forms.Button()
         Me.ContextMenuStrip6 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ESPToSendInResultsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OverrideCheckSendsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PauseResumeToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator()
         Me.PauseAndResumeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnNextRound = New System.Windows.Forms.Button()
         Me.btnGetRegisters = New System.Windows.Forms.Button()
@@ -312,7 +312,7 @@ Partial Class Form1
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RecoverToolStripMenuItem, Me.RecoverToolStripMenuItem1, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RecoverToolStripMenuItem, Me.ToolStripSeparator8, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
@@ -323,10 +323,10 @@ Partial Class Form1
         Me.RecoverToolStripMenuItem.Size = New System.Drawing.Size(116, 22)
         Me.RecoverToolStripMenuItem.Text = "Recover"
         '
-        'RecoverToolStripMenuItem1
+        'ToolStripSeparator8
         '
-        Me.RecoverToolStripMenuItem1.Name = "RecoverToolStripMenuItem1"
-        Me.RecoverToolStripMenuItem1.Size = New System.Drawing.Size(113, 6)
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(113, 6)
         '
         'ExitToolStripMenuItem
         '
@@ -432,7 +432,7 @@ Partial Class Form1
         '
         'ContextMenuStrip2
         '
-        Me.ContextMenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutBumpHosterToolStripMenuItem1, Me.ExitToolStripMenuItem1, Me.ExitToolStripMenuItem2})
+        Me.ContextMenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutBumpHosterToolStripMenuItem1, Me.ToolStripSeparator10, Me.ExitToolStripMenuItem2})
         Me.ContextMenuStrip2.Name = "ContextMenuStrip2"
         Me.ContextMenuStrip2.Size = New System.Drawing.Size(152, 54)
         '
@@ -442,10 +442,10 @@ Partial Class Form1
         Me.AboutBumpHosterToolStripMenuItem1.Size = New System.Drawing.Size(151, 22)
         Me.AboutBumpHosterToolStripMenuItem1.Text = "About Bump..."
         '
-        'ExitToolStripMenuItem1
+        'ToolStripSeparator10
         '
-        Me.ExitToolStripMenuItem1.Name = "ExitToolStripMenuItem1"
-        Me.ExitToolStripMenuItem1.Size = New System.Drawing.Size(148, 6)
+        Me.ToolStripSeparator10.Name = "ToolStripSeparator10"
+        Me.ToolStripSeparator10.Size = New System.Drawing.Size(148, 6)
         '
         'ExitToolStripMenuItem2
         '
@@ -715,7 +715,7 @@ Partial Class Form1
         '
         'ContextMenuStrip4
         '
-        Me.ContextMenuStrip4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ListTotalBumpsToolStripMenuItem, Me.ListTotalRainbowsToolStripMenuItem, Me.ListRoundRainbowsToolStripMenuItem, Me.ListTotalRainbowsToolStripMenuItem1})
+        Me.ContextMenuStrip4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ListTotalBumpsToolStripMenuItem, Me.ToolStripSeparator11, Me.ListRoundRainbowsToolStripMenuItem, Me.ListTotalRainbowsToolStripMenuItem1})
         Me.ContextMenuStrip4.Name = "ContextMenuStrip4"
         Me.ContextMenuStrip4.Size = New System.Drawing.Size(177, 76)
         '
@@ -725,10 +725,10 @@ Partial Class Form1
         Me.ListTotalBumpsToolStripMenuItem.Size = New System.Drawing.Size(176, 22)
         Me.ListTotalBumpsToolStripMenuItem.Text = "List Total Bumps"
         '
-        'ListTotalRainbowsToolStripMenuItem
+        'ToolStripSeparator11
         '
-        Me.ListTotalRainbowsToolStripMenuItem.Name = "ListTotalRainbowsToolStripMenuItem"
-        Me.ListTotalRainbowsToolStripMenuItem.Size = New System.Drawing.Size(173, 6)
+        Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
+        Me.ToolStripSeparator11.Size = New System.Drawing.Size(173, 6)
         '
         'ListRoundRainbowsToolStripMenuItem
         '
@@ -754,7 +754,7 @@ Partial Class Form1
         '
         'ContextMenuStrip6
         '
-        Me.ContextMenuStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ESPToSendInResultsToolStripMenuItem, Me.OverrideCheckSendsToolStripMenuItem1, Me.PauseResumeToolStripMenuItem, Me.PauseAndResumeToolStripMenuItem})
+        Me.ContextMenuStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ESPToSendInResultsToolStripMenuItem, Me.OverrideCheckSendsToolStripMenuItem1, Me.ToolStripSeparator12, Me.PauseAndResumeToolStripMenuItem})
         Me.ContextMenuStrip6.Name = "ContextMenuStrip6"
         Me.ContextMenuStrip6.Size = New System.Drawing.Size(190, 76)
         '
@@ -770,10 +770,10 @@ Partial Class Form1
         Me.OverrideCheckSendsToolStripMenuItem1.Size = New System.Drawing.Size(189, 22)
         Me.OverrideCheckSendsToolStripMenuItem1.Text = "Override Check Sends"
         '
-        'PauseResumeToolStripMenuItem
+        'ToolStripSeparator12
         '
-        Me.PauseResumeToolStripMenuItem.Name = "PauseResumeToolStripMenuItem"
-        Me.PauseResumeToolStripMenuItem.Size = New System.Drawing.Size(186, 6)
+        Me.ToolStripSeparator12.Name = "ToolStripSeparator12"
+        Me.ToolStripSeparator12.Size = New System.Drawing.Size(186, 6)
         '
         'PauseAndResumeToolStripMenuItem
         '

@@ -4,7 +4,7 @@ Partial Class Form1
     Friend WithEvents btnMacro7 As System.Windows.Forms.Button
     Friend WithEvents ContextMenuStrip4 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ListTotalBumpsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ListTotalRainbowsToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ListRoundRainbowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ListTotalRainbowsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip5 As System.Windows.Forms.ContextMenuStrip
@@ -72,7 +72,7 @@ Partial Class Form1
     Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
     Friend WithEvents JackpotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PauseResumeToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PauseAndResumeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NamesToChange As System.Windows.Forms.ListView
     Friend WithEvents NamesChanged As System.Windows.Forms.ListView
