@@ -63,32 +63,32 @@ Partial Public Class Form1
 
                     playerMessage = personsBody.Split("|")
                     ' The row updated is the one this player's prefix was built from.
-                    Dim mySearchText As ListViewItem = ListView1.Items.Item(i)
+                    Dim playerRow As ListViewItem = ListView1.Items.Item(i)
                     ' The sent flag in column 8 makes a second check in the same round skip a
                     ' player who was already scored, so totals are not added twice. It must hold
                     ' text Convert.ToBoolean accepts, such as "True" or "False".
-                    If Convert.ToBoolean(mySearchText.SubItems(8).Text) = True Then
+                    If Convert.ToBoolean(playerRow.SubItems(8).Text) = True Then
                         Exit For
                     End If
                     ' Field 30 must match column 3 for the result to count, so a result line needs
                     ' at least 31 fields; a shorter one throws here, outside any Try.
-                    If playerMessage(30) <> mySearchText.SubItems(3).Text Then
+                    If playerMessage(30) <> playerRow.SubItems(3).Text Then
                         Exit For
                     End If
                     ' Columns 10, 9, 12 and 11 hold this round's values of fields 0, 2, 3 and 4,
                     ' while columns 1, 5, 6 and 7 add the same fields up across rounds; column 2
                     ' only adds up field 1. Example: column 1 at 12 and field 0 of 3 gives column
                     ' 10 = 3 and column 1 = 15.
-                    mySearchText.SubItems(10).Text = Convert.ToInt32(playerMessage(0))
-                    mySearchText.SubItems(1).Text = Convert.ToInt32(mySearchText.SubItems(1).Text) + Convert.ToInt32(playerMessage(0))
-                    mySearchText.SubItems(2).Text = Convert.ToInt32(mySearchText.SubItems(2).Text) + Convert.ToInt32(playerMessage(1))
-                    mySearchText.SubItems(9).Text = Convert.ToInt32(playerMessage(2))
-                    mySearchText.SubItems(5).Text = Convert.ToInt32(mySearchText.SubItems(5).Text) + Convert.ToInt32(playerMessage(2))
-                    mySearchText.SubItems(12).Text = Convert.ToInt32(playerMessage(3))
-                    mySearchText.SubItems(6).Text = Convert.ToInt32(mySearchText.SubItems(6).Text) + Convert.ToInt32(playerMessage(3))
-                    mySearchText.SubItems(11).Text = Convert.ToInt32(playerMessage(4))
-                    mySearchText.SubItems(7).Text = Convert.ToInt32(mySearchText.SubItems(7).Text) + Convert.ToInt32(playerMessage(4))
-                    mySearchText.SubItems(8).Text = True
+                    playerRow.SubItems(10).Text = Convert.ToInt32(playerMessage(0))
+                    playerRow.SubItems(1).Text = Convert.ToInt32(playerRow.SubItems(1).Text) + Convert.ToInt32(playerMessage(0))
+                    playerRow.SubItems(2).Text = Convert.ToInt32(playerRow.SubItems(2).Text) + Convert.ToInt32(playerMessage(1))
+                    playerRow.SubItems(9).Text = Convert.ToInt32(playerMessage(2))
+                    playerRow.SubItems(5).Text = Convert.ToInt32(playerRow.SubItems(5).Text) + Convert.ToInt32(playerMessage(2))
+                    playerRow.SubItems(12).Text = Convert.ToInt32(playerMessage(3))
+                    playerRow.SubItems(6).Text = Convert.ToInt32(playerRow.SubItems(6).Text) + Convert.ToInt32(playerMessage(3))
+                    playerRow.SubItems(11).Text = Convert.ToInt32(playerMessage(4))
+                    playerRow.SubItems(7).Text = Convert.ToInt32(playerRow.SubItems(7).Text) + Convert.ToInt32(playerMessage(4))
+                    playerRow.SubItems(8).Text = True
 
                     'Tracking of players message for the end of sweep list
                     Dim playersPosition As Integer
@@ -100,9 +100,9 @@ Partial Public Class Form1
                     ' one more than the digits in the round label. Every field from 5 on is
                     ' prefixed with "|", so the stored text begins with "|".
                     If Convert.ToInt32(lblRound.Text) > 9 Then
-                        mySearchText.SubItems(13).Text = playersMessage.Remove(playersMessage.Length - 3)
+                        playerRow.SubItems(13).Text = playersMessage.Remove(playersMessage.Length - 3)
                     Else
-                        mySearchText.SubItems(13).Text = playersMessage.Remove(playersMessage.Length - 2)
+                        playerRow.SubItems(13).Text = playersMessage.Remove(playersMessage.Length - 2)
                     End If
                     Exit For
                 End If
@@ -138,7 +138,7 @@ Partial Public Class Form1
     Sub CheckAllSent()
         TalkDelay = My.Settings.TalkDelay
         ESPDelay = My.Settings.ESPDelay
-        Dim numSent As Boolean = True
+        Dim allSent As Boolean = True
         Dim i, j, numPlayers As Integer
         numPlayers = 0
         Dim tmpStr As String = "** Checking Everyone has Sent in their Results **"
@@ -146,7 +146,7 @@ Partial Public Class Form1
         Delay(TalkDelay)
         For i = 0 To ListView1.Items.Count - 1
             If Not CBool(ListView1.Items.Item(i).SubItems(8).Text) Then
-                numSent = False
+                allSent = False
                 With ListView1.Items.Item(i).SubItems(0)
                     tmpStr = .Text
                     DapiSpeak(tmpStr, 5000)
@@ -158,14 +158,14 @@ Partial Public Class Form1
         For j = 0 To ListView1.Items.Count - 1
             If CBool(ListView1.Items.Item(j).SubItems(8).Text) Then
                 numPlayers += 1
-                ' With an empty list numSent stays True, so the check passes and the round is
+                ' With an empty list allSent stays True, so the check passes and the round is
                 ' closed.
                 If numPlayers = ListView1.Items.Count Then
-                    numSent = True
+                    allSent = True
                 End If
             End If
         Next
-        If numSent Then
+        If allSent Then
             tmpStr = "** Check OK **"
             DapiSpeak(tmpStr, 5000)
             Delay(TalkDelay)
@@ -192,23 +192,23 @@ Partial Public Class Form1
     Sub CheckAllSent2()
         TalkDelay = My.Settings.TalkDelay
         ESPDelay = My.Settings.ESPDelay
-        Dim numSent As Boolean = True
+        Dim allSent As Boolean = True
         Dim i, j, numPlayers As Integer
         numPlayers = 0
         For i = 0 To ListView1.Items.Count - 1
             If Not CBool(ListView1.Items.Item(i).SubItems(8).Text) Then
-                numSent = False
+                allSent = False
             End If
         Next
         For j = 0 To ListView1.Items.Count - 1
             If CBool(ListView1.Items.Item(j).SubItems(8).Text) Then
                 numPlayers += 1
                 If numPlayers = ListView1.Items.Count Then
-                    numSent = True
+                    allSent = True
                 End If
             End If
         Next
-        If numSent Then
+        If allSent Then
             Delay(TalkDelay)
             Dim tmpStr As String
             tmpStr = "Round is Finished and Adding Scores"
