@@ -382,7 +382,7 @@ Partial Public Class Form1
         listDonators = My.Settings.JackpotDonators
 
         'Get Dp Winners List from Settings.Settings
-        list = My.Settings.DPWinners
+        dpWinners = My.Settings.DPWinners
 
         'Resort the ListView1 items
         ListView1.Sorting = SortOrder.Ascending

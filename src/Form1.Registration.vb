@@ -29,8 +29,8 @@ Partial Public Class Form1
         btnGetRegisters.Select()
         ' The list is late-bound here, and the emptied list is then stored as DPWinners, so a new
         ' game starts with no DP winners.
-        list.clear()
-        My.Settings.DPWinners = list
+        dpWinners.clear()
+        My.Settings.DPWinners = dpWinners
         JackpotToolStripMenuItem.Enabled = True
         TiebreakerToolStripMenuItem.Enabled = True
 

@@ -478,7 +478,7 @@ Partial Public Class Form1
         ' The draw pool is rebuilt from the list only while no winner is recorded, so after a
         ' reset clears the winners the next click refills it. Pool entries are name, column 1 and
         ' column 2 joined by "|".
-        If list.Count = 0 Then
+        If dpWinners.Count = 0 Then
             For i = 0 To ListView1.Items.Count - 1
                 item = ListView1.Items(i)
                 names.Add(item.SubItems(0).Text + "|" + item.SubItems(1).Text + "|" + item.SubItems(2).Text)
@@ -492,10 +492,10 @@ Partial Public Class Form1
             strDPRndMsg = names(rndMsg)
             Dim msg() As String = strDPRndMsg.Split("|")
             Dim strNum As String = msg(0)
-            list.Add(strDPRndMsg)
+            dpWinners.Add(strDPRndMsg)
             ' The winner is saved to settings before being announced, so the record survives a
             ' restart even if the announcement is cut short.
-            My.Settings.DPWinners = list
+            My.Settings.DPWinners = dpWinners
             My.Settings.Save()
             DapiSpeak("Drawing a Player at Random... ", 5000)
             Delay(1)
@@ -514,7 +514,7 @@ Partial Public Class Form1
             Dim result As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If result = Windows.Forms.DialogResult.Yes Then
                 ' Only the winners are cleared here; the pool is refilled on the next click.
-                list.clear()
+                dpWinners.clear()
             End If
         End If
     End Sub
@@ -522,7 +522,7 @@ Partial Public Class Form1
     Private Sub btnDPWinners_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnDPWinners.MouseClick
         TalkDelay = My.Settings.TalkDelay
         ESPDelay = My.Settings.ESPDelay
-        If list.count = 0 Then
+        If dpWinners.count = 0 Then
             'No Players in List so Exit Sub
             Dim message, title As String
             message = "No players have been called!"
@@ -533,7 +533,7 @@ Partial Public Class Form1
         DapiSpeak("The DP Winners are... ", 5000)
         Delay(TalkDelay)
         ' Only the name part of each saved winner is spoken.
-        For Each winner As String In list
+        For Each winner As String In dpWinners
             Dim msg() As String = winner.Split("|")
             DapiSpeak(msg(0), 5000)
             Delay(TalkDelay)

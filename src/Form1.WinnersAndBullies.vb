@@ -376,9 +376,9 @@ Partial Public Class Form1
 
             End If
 
-            ' list is declared As Object, so Count and the For Each below are resolved late, at
+            ' dpWinners is declared As Object, so Count and the For Each below are resolved late, at
             ' run time.
-            If list.count = 0 Then
+            If dpWinners.count = 0 Then
                 Dim message As String = "No players have been called!"
                 Dim caption As String = "Players not found!"
                 Dim result As DialogResult = MessageBox.Show(message, caption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -388,7 +388,7 @@ Partial Public Class Form1
                 Call DapiSpeak(Txt, 5000)
                 Delay(TalkDelay)
                 Dim printline As String
-                For Each line As String In list
+                For Each line As String In dpWinners
                     printline = line
                     ' Each entry is pipe-delimited, and only the first field is spoken.
                     Dim fields() As String = printline.Split("|"c)

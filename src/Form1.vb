@@ -70,7 +70,7 @@ Partial Public Class Form1
     ''' late; a misspelt member fails only at run time.
     ''' </summary>
     Private names = New ArrayList
-    Private list = New ArrayList
+    Private dpWinners = New ArrayList
     Private rnd As New Random
     Private intRound As Integer = 0
     Private GetHost As String
