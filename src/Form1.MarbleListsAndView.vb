@@ -3,7 +3,6 @@
 Imports System.IO
 Imports System.Net.Mail
 Imports System.Net.NetworkInformation
-Imports Microsoft.Office.Interop
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices

@@ -3,7 +3,6 @@ Option Strict Off
 
 Imports System.IO
 Imports System.Runtime.InteropServices
-Imports Bump_Hoster.Form1
 
 Partial Public Class Form1
 
