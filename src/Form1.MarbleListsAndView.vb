@@ -246,14 +246,14 @@ Partial Public Class Form1
                 Dim strResult As String
                 Dim spinResult As String = ""
                 Dim playerSplit As String()
-                Dim bumpeeR As String
+                Dim playerName As String
                 Dim rainbowMarbles As Boolean = False
 
                 Do While mySR.Peek() <> -1
                     sLine = mySR.ReadLine
                     spinResult = DecryptSpin(sLine)
                     playerSplit = spinResult.Split("|"c)
-                    bumpeeR = playerSplit(0)
+                    playerName = playerSplit(0)
                     ' Field 0 is the player and field 9 is this round's rainbow count. A line with
                     ' fewer than ten fields throws and ends the listing.
                     strResult = playerSplit(9)
@@ -261,7 +261,7 @@ Partial Public Class Form1
                     ' announced.
                     If strResult <> "0" Then
                         rainbowMarbles = True
-                        total = bumpeeR & " - " & strResult
+                        total = playerName & " - " & strResult
                         DapiSpeak(total, 5000)
                         Delay(TalkDelay)
                     End If
@@ -308,19 +308,19 @@ Partial Public Class Form1
                 Dim strResult As String
                 Dim spinResult As String = ""
                 Dim playerSplit As String()
-                Dim bumpeeR As String
+                Dim playerName As String
                 Dim isBlack As Boolean = False
 
                 Do While mySR.Peek() <> -1
                     sLine = mySR.ReadLine
                     spinResult = DecryptSpin(sLine)
                     playerSplit = spinResult.Split("|"c)
-                    bumpeeR = playerSplit(0)
+                    playerName = playerSplit(0)
                     ' Field 12 holds this round's black count, so every line needs at least 13 fields.
                     strResult = playerSplit(12)
                     If strResult <> "0" Then
                         isBlack = True
-                        total = bumpeeR & " - " & strResult
+                        total = playerName & " - " & strResult
                         DapiSpeak(total, 5000)
                         Delay(TalkDelay)
                     End If
@@ -430,17 +430,17 @@ Partial Public Class Form1
                     txtPlayerName.Text = eachItem.Text
                     Dim ctr As Integer = 1
 
-                    ' Loop Maxrows
-                    Dim rowMax As Integer
-                    For rowMax = 0 To picGrid.GetUpperBound(0)
-                        Dim colMax As Integer
-                        ' Loop Maxcolumns
-                        For colMax = 0 To picGrid.GetUpperBound(1)
+                    ' Loop rows
+                    Dim row As Integer
+                    For row = 0 To picGrid.GetUpperBound(0)
+                        Dim col As Integer
+                        ' Loop columns
+                        For col = 0 To picGrid.GetUpperBound(1)
                             Dim eachMarble As String = playerSplit(ctr)
                             ' Only the first character of each field counts. A "-" leaves the cell
                             ' empty, and anything else must be a digit for CInt.
                             If Not eachMarble(0).ToString.Equals("-") Then
-                                picGrid(rowMax, colMax).Image = GetMarbleImage(CInt(eachMarble(0).ToString))
+                                picGrid(row, col).Image = GetMarbleImage(CInt(eachMarble(0).ToString))
                             End If
                             ctr = ctr + 1
                         Next
