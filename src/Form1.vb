@@ -52,14 +52,13 @@ Partial Public Class Form1
     Private Const COLS As Integer = 5
     ''' <summary>
     ''' VB array bounds are upper indexes, so 5 - 1 gives five slots, 0 to 4, the same count as pic0
-    ''' to pic4. The bounds are literal, so changing ROWS or COLS does not resize this array or
-    ''' picGrid.
+    ''' to pic4. The bound is literal, so changing ROWS or COLS does not resize this array.
     ''' </summary>
     Private picMarbles(5 - 1) As PictureBox
     ''' <summary>
-    ''' Twenty-five cells, indexes 0 to 4 in each dimension, the same count as pic00 to pic44.
+    ''' ROWS by COLS cells, indexes 0 to 4 in each dimension, the same count as pic00 to pic44.
     ''' </summary>
-    Private picGrid(5 - 1, 5 - 1) As PictureBox
+    Private picGrid(ROWS - 1, COLS - 1) As PictureBox
     ''' <summary>
     ''' Nothing means no marble is selected.
     ''' </summary>
