@@ -44,11 +44,7 @@ Partial Public Class Form1
         ESPDelay = My.Settings.ESPDelay
         For i As Integer = 0 To ListView1.Items.Count - 1
             If CType(ListView1.Items.Item(i).SubItems.Item(8).Text, Boolean) = False Then
-                Dim xreader As ListViewItem.ListViewSubItem
-                xreader = ListView1.Items.Item(i).SubItems.Item(0)
-                Dim xread As String = xreader.Text
-                DapiESP(xread, "Please Send in Your Results Now!", 5000)
-                xreader.Text = xread
+                DapiESP(ListView1.Items.Item(i).SubItems.Item(0).Text, "Please Send in Your Results Now!", 5000)
                 Delay(ESPDelay)
             End If
         Next

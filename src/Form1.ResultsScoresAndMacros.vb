@@ -147,12 +147,8 @@ Partial Public Class Form1
         For i = 0 To ListView1.Items.Count - 1
             If Not CBool(ListView1.Items.Item(i).SubItems(8).Text) Then
                 allSent = False
-                With ListView1.Items.Item(i).SubItems(0)
-                    tmpStr = .Text
-                    DapiSpeak(tmpStr, 5000)
-                    .Text = tmpStr
-                    Delay(TalkDelay)
-                End With
+                DapiSpeak(ListView1.Items.Item(i).SubItems(0).Text, 5000)
+                Delay(TalkDelay)
             End If
         Next
         For j = 0 To ListView1.Items.Count - 1
