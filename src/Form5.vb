@@ -49,10 +49,10 @@ Public Class Form5
                 AvieName = arrPayment(6)
                 ' Names of up to four words are rebuilt, and at most one of these three strings is
                 ' non-empty. A split of length 9 gives words 6, 7 and 8.
-                Dim strArraylenght7 As String = If(arrPayment.Length = 8, " " + arrPayment(7), "")
-                Dim strArraylenght8 As String = If(arrPayment.Length = 9, " " + arrPayment(7) + " " + arrPayment(8), "")
-                Dim strArraylenght9 As String = If(arrPayment.Length = 10, " " + arrPayment(7) + " " + arrPayment(8) + " " + arrPayment(9), "")
-                AvieName = AvieName + strArraylenght7 + strArraylenght8 + strArraylenght9
+                Dim strArrayLength7 As String = If(arrPayment.Length = 8, " " + arrPayment(7), "")
+                Dim strArrayLength8 As String = If(arrPayment.Length = 9, " " + arrPayment(7) + " " + arrPayment(8), "")
+                Dim strArrayLength9 As String = If(arrPayment.Length = 10, " " + arrPayment(7) + " " + arrPayment(8) + " " + arrPayment(9), "")
+                AvieName = AvieName + strArrayLength7 + strArrayLength8 + strArrayLength9
                 TextBoxAvieName.Text = AvieName
                 Exit For
             End If
