@@ -31,7 +31,7 @@ Partial Public Class Form1
             If Result = System.Windows.Forms.DialogResult.Yes Then
                 Module1.Delay(TalkDelay)
                 DapiSpeak("Host Overrides Check Sends", 5000)
-                ListView1.SelectedItems.Item(0).SubItems.Item(8).Text = CType(True, String)
+                Item.SubItems.Item(8).Text = CType(True, String)
             End If
         Next
     End Sub

@@ -50,11 +50,11 @@ Public Class PlayerListTests
         Answers.Enqueue(DialogResult.Yes)
         Click(main.ReSendSpinToPlayerToolStripMenuItem)
         Click(main.ESPPlayerToSendInResultsToolStripMenuItem)
-        Answers.Enqueue(DialogResult.Yes)
+        Answers.Enqueue(DialogResult.No)
         Click(main.OverrideSelectedPlayerToolStripMenuItem)
         AssertSpoken(since, "ESP to Bob: " & Column(main, 1, 14), "ESP to Bob: ** Get Your Marbles for Round 1 and Send in Your Results **",
-                     "ESP to Bob: Please Send in Your Results Now!", "Host Overrides Check Sends")
-        Assert.Equal("True", Column(main, 1, 8))
+                     "ESP to Bob: Please Send in Your Results Now!")
+        Assert.Equal("False", Column(main, 1, 8))
         Click(main.AddPlayerToTiebreakerToolStripMenuItem)
         Raise(main.ListView1, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal("Players 2", MyProject.Forms.Form6.ListViewTiebreaker.Columns(0).Text)
@@ -64,6 +64,10 @@ Public Class PlayerListTests
         Click(main.ReSendSpinsToAllPlayersToolStripMenuItem)
         AssertSpoken(since, "ESP to Alice: " & Column(main, 0, 14), "ESP to Bob: " & Column(main, 1, 14),
                      "** Get Your Marbles for Round 1 and Send in Your Results **")
+        Answers.Enqueue(DialogResult.Yes)
+        Answers.Enqueue(DialogResult.Yes)
+        Click(main.OverrideSelectedPlayerToolStripMenuItem)
+        Assert.Equal({"True", "True"}, {Column(main, 0, 8), Column(main, 1, 8)})
         main.ListView1.Items(0).Selected = False
         Answers.Enqueue(DialogResult.Yes)
         Click(main.DeletePlayerToolStripMenuItem)
